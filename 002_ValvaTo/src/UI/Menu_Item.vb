@@ -1,0 +1,39 @@
+Option Strict On
+Imports Microsoft.VisualBasic
+Imports System.ComponentModel
+
+Imports BaseClasses
+Imports BaseClasses.Data
+Imports BaseClasses.Web.UI.WebControls
+
+Namespace UI
+   Public Class Menu_Item
+         Inherits ValvaTo.UI.BaseApplicationUserControl
+         Implements IMenu_Item
+      
+      Protected _Button As BaseClasses.Web.UI.WebControls.LinkButton
+      
+      <Bindable(true), DesignerSerializationVisibility(DesignerSerializationVisibility.Content), Category("Behavior"), NotifyParentProperty(true), DefaultValue("")> _
+      Public ReadOnly Property Button() As BaseClasses.Web.UI.WebControls.LinkButton Implements IMenu_Item.Button
+         Get
+            Return Me._Button
+         End Get
+      End Property
+      
+      
+      Protected ReadOnly Property Profile() As System.Web.Profile.DefaultProfile
+        Get
+          Return CType(Me.Context.Profile, System.Web.Profile.DefaultProfile)
+        End Get
+      End Property
+      
+      Protected ReadOnly Property ApplicationInstance() As ASP.global_asax
+        Get
+          Return CType(Me.Context.ApplicationInstance, ASP.global_asax)
+        End Get
+      End Property
+      
+      
+      
+   End Class
+End Namespace

@@ -1,0 +1,39 @@
+Option Strict On
+Imports Microsoft.VisualBasic
+Imports System.ComponentModel
+
+Imports BaseClasses
+Imports BaseClasses.Data
+Imports BaseClasses.Web.UI.WebControls
+
+Namespace UI
+   Public Class Menu_Item_HighlightedVertical
+         Inherits ValvaTo.UI.BaseApplicationUserControl
+         Implements IMenu_Item_HighlightedVertical
+      
+      Protected _Button As BaseClasses.Web.UI.WebControls.LinkButton
+      
+      <DesignerSerializationVisibility(DesignerSerializationVisibility.Content), Category("Behavior"), NotifyParentProperty(true), DefaultValue(""), Bindable(true)> _
+      Public ReadOnly Property Button() As BaseClasses.Web.UI.WebControls.LinkButton Implements IMenu_Item_HighlightedVertical.Button
+         Get
+            Return Me._Button
+         End Get
+      End Property
+      
+      
+      Protected ReadOnly Property Profile() As System.Web.Profile.DefaultProfile
+        Get
+          Return CType(Me.Context.Profile, System.Web.Profile.DefaultProfile)
+        End Get
+      End Property
+      
+      Protected ReadOnly Property ApplicationInstance() As ASP.global_asax
+        Get
+          Return CType(Me.Context.ApplicationInstance, ASP.global_asax)
+        End Get
+      End Property
+      
+      
+      
+   End Class
+End Namespace
