@@ -68,7 +68,7 @@ namespace BaseClasses.Web.UI.WebControls
                 string groupId = GroupName;
 
                 string uniqueId = UniqueID;
-                int index = uniqueId.LastIndexOf(':');
+                int index = uniqueId.LastIndexOf(IdSeparator);
                 if (index >= 0) {
                     groupId = uniqueId.Substring(0, index+1) + groupId;
                 }

@@ -566,7 +566,7 @@ Partial Public Class AddTrainingCoursePage
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected SaveButton As Global.ThemeButton
+    Protected SaveButton As Global.ValvaTo.UI.ThemeButton
 
     '''<summary>
     '''CancelButton control.
@@ -575,7 +575,7 @@ Partial Public Class AddTrainingCoursePage
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected CancelButton As Global.ThemeButton
+    Protected CancelButton As Global.ValvaTo.UI.ThemeButton
 
     '''<summary>
     '''PageFooter control.
@@ -584,7 +584,7 @@ Partial Public Class AddTrainingCoursePage
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected PageFooter As Global.Footer
+    Protected PageFooter As Global.ValvaTo.UI.Footer
 
     '''<summary>
     '''ValidationSummary1 control.

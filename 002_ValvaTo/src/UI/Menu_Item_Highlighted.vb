@@ -20,9 +20,9 @@ Namespace UI
         End Get
       End Property
       
-      Protected ReadOnly Property ApplicationInstance() As ASP.global_asax
+      Protected ReadOnly Property ApplicationInstance() As ValvaTo.[Global]
         Get
-          Return CType(Me.Context.ApplicationInstance, ASP.global_asax)
+          Return CType(Me.Context.ApplicationInstance, ValvaTo.[Global])
         End Get
       End Property
       

@@ -152,7 +152,7 @@ Partial Public Class Pagination
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected _PageSizeButton As Global.ThemeButton
+    Protected _PageSizeButton As Global.ValvaTo.UI.ThemeButton
 
     '''<summary>
     '''_TotalItems control.

@@ -155,12 +155,12 @@ Partial Public Class Pagination
     End Property
 
     '  Get a reference to the application object for application defined properties
-    Protected ReadOnly Property [ApplicationInstance]() As ASP.global_asax
+    Protected ReadOnly Property [ApplicationInstance]() As ValvaTo.[Global]
         Get
-            ' ASP.global_asax is the class compiled from Global.asax. The cast is redone on each
+            ' ValvaTo.[Global] is the class compiled from Global.asax. The cast is redone on each
             ' read and throws InvalidCastException if the running application instance is of
             ' another type.
-            [ApplicationInstance] = CType(Me.Context.ApplicationInstance, ASP.global_asax)
+            [ApplicationInstance] = CType(Me.Context.ApplicationInstance, ValvaTo.[Global])
         End Get
     End Property
 

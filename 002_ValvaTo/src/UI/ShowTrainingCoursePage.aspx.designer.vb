@@ -386,7 +386,7 @@ Partial Public Class ShowTrainingCoursePage
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected OKButton As Global.ThemeButton
+    Protected OKButton As Global.ValvaTo.UI.ThemeButton
 
     '''<summary>
     '''PageFooter control.
@@ -395,7 +395,7 @@ Partial Public Class ShowTrainingCoursePage
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected PageFooter As Global.Footer
+    Protected PageFooter As Global.ValvaTo.UI.Footer
 
     '''<summary>
     '''ValidationSummary1 control.

@@ -30,9 +30,9 @@ Partial Public Class ShowTrainingCoursePage
 	End Property
 
 	' Get a reference to the application object for application defined properties
-	Protected ReadOnly Property [ApplicationInstance]() As ASP.global_asax
+	Protected ReadOnly Property [ApplicationInstance]() As ValvaTo.[Global]
 		Get
-			[ApplicationInstance] = CType(Me.Context.ApplicationInstance, ASP.global_asax)
+			[ApplicationInstance] = CType(Me.Context.ApplicationInstance, ValvaTo.[Global])
 		End Get
 	End Property
 #End Region

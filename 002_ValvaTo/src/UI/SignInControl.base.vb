@@ -269,9 +269,9 @@ Public Class SignIn_Control
         End Get
     End Property
 
-    Protected ReadOnly Property ApplicationInstance() As ASP.global_asax
+    Protected ReadOnly Property ApplicationInstance() As ValvaTo.[Global]
         Get
-            Return CType(Me.Context.ApplicationInstance, ASP.global_asax)
+            Return CType(Me.Context.ApplicationInstance, ValvaTo.[Global])
         End Get
     End Property
 

@@ -1,0 +1,5 @@
+Namespace UI
+	Public Interface ISignIn_Control
+
+	End Interface
+End Namespace

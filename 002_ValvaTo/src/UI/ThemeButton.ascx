@@ -1,0 +1,2 @@
+<%@ Control Inherits="ValvaTo.UI.ThemeButton" %>
+<span class="button"><BaseClasses:LinkButton runat="server" id="_Button" /></span>
