@@ -4,7 +4,7 @@
 # SKIP_BUILD=1 serves what is built; RUN_DIR holds nginx's files (default: a new temp folder).
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
-web="$here/002_ValvaTo/src"
+web=${WEB_ROOT:-$here/002_ValvaTo/src}
 port=${PORT:-8080}
 fcgi_port=${FCGI_PORT:-$((port + 1000))}
 run=${RUN_DIR:-$(mktemp -d)}
