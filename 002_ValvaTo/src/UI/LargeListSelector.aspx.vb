@@ -64,6 +64,8 @@ Public Class [LargeListSelector]
 
     AddHandler Me.Load, AddressOf Page_Load_RegisterAutoCloseScript
 
+    AddHandler Me.ApplicationEvent, AddressOf SenderButton_ApplicationEvent
+
  End Sub
 
    ' ------------------------------------------------------------------------

@@ -83,7 +83,7 @@ namespace BaseClasses.Web.UI.WebControls
     {
         protected override bool IsValidText(string text, BaseColumn column)
         {
-            return column == null || column.Length <= 0 || column is NumberColumn || text.Length <= column.Length;
+            return !(column is StringColumn) || column.Length <= 0 || text.Length <= column.Length;
         }
     }
 
