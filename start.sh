@@ -38,5 +38,5 @@ fcgi=$!
 nginx -c "$run/nginx.conf" &
 web_server=$!
 trap 'kill $fcgi $web_server 2>/dev/null; wait 2>/dev/null' EXIT INT TERM
-echo "ValvaTo: http://127.0.0.1:$port/UI/AddTrainingCoursePage.aspx"
+echo "ValvaTo: http://127.0.0.1:$port/UI/ShowTrainingCourseTablePage.aspx"
 wait -n

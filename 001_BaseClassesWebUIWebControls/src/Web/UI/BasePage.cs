@@ -68,8 +68,6 @@ namespace BaseClasses.Web.UI
             if (index < 0) index = history.Count;
             Response.Redirect(index > 0 ? history[index - 1] : ApplicationSettings.Current.DefaultPageUrl, endResponse);
         }
-
-        public void RedirectBack() { RedirectBack(true); }
     }
 
     /// <summary>The base of the application's user controls.</summary>
