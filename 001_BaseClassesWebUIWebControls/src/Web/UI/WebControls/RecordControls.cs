@@ -151,7 +151,8 @@ namespace BaseClasses.Web.UI.WebControls
         public virtual void OnApplicationEvent(ApplicationEventArgs args)
         {
             var source = args.EventSource as Control;
-            switch (StringUtils.InvariantLCase(args.CustomEventName) ?? "")
+            string name = StringUtils.InvariantLCase(args.CustomEventName) ?? "";
+            switch (name)
             {
                 case "firstpage": PageIndex = 0; break;
                 case "previouspage": PageIndex = Math.Max(0, PageIndex - 1); break;
@@ -183,7 +184,7 @@ namespace BaseClasses.Web.UI.WebControls
                     var row = GetSelectedRecordComponent() as IRecordSource;
                     var rec = row == null ? null : row.GetRecordData(true) as PrimaryKeyRecord;
                     if (rec == null) break;
-                    if (args.CustomEventName.ToLowerInvariant() == "delete") rec.Delete();
+                    if (name == "delete") rec.Delete();
                     else Page.Response.Redirect(string.Format(args.RedirectUrl, HttpUtility.UrlEncode(rec.GetID().ToString())));
                     break;
                 default:
@@ -221,10 +222,9 @@ namespace BaseClasses.Web.UI.WebControls
                 if (id.EndsWith("CurrentPage")) paging.Text = (PageIndex + 1).ToString();
                 else if (id.EndsWith("TotalPages")) paging.Text = pages.ToString();
                 else if (id.EndsWith("TotalItems")) paging.Text = count.ToString();
+                else if (id.EndsWith("PageSize"))
+                    foreach (var box in MiscUtils.FindOwnControls<System.Web.UI.WebControls.TextBox>(paging)) box.Text = PageSize.ToString();
             }
-            foreach (var box in MiscUtils.FindOwnControls<PagingControl>(this).Where(p => (p.ID ?? "").EndsWith("PageSize"))
-                .SelectMany(p => MiscUtils.FindOwnControls<System.Web.UI.WebControls.TextBox>(p)))
-                box.Text = PageSize.ToString();
         }
     }
 
