@@ -11,7 +11,7 @@ run=${RUN_DIR:-$(mktemp -d)}
 export MONO_IOMAP=all
 [ "${SKIP_BUILD:-0}" = 1 ] || dotnet build "$web/ValvaTo.vbproj" -nologo -v q
 [ -f "$web/App_Data/ValvaTo.db" ] || sqlite3 "$web/App_Data/ValvaTo.db" < "$web/App_Data/Schema.sql"
-mkdir -p "$run"
+mkdir -p "$run" && chmod 755 "$run"  # nginx's workers keep large posted forms in it
 cat > "$run/nginx.conf" <<CONF
 daemon off;
 pid $run/nginx.pid;

@@ -24,7 +24,6 @@ Public Class SiteFixture
         info.EnvironmentVariables("SKIP_BUILD") = "1"
         info.EnvironmentVariables("WEB_ROOT") = Root
         info.EnvironmentVariables("PORT") = Port.ToString()
-        info.EnvironmentVariables("RUN_DIR") = Path.Combine(Root, "run")
         Server = Process.Start(info)
         AppDomain.CurrentDomain.SetData("DataDirectory", Path.Combine(Root, "App_Data"))
         Dim deadline As Date = Date.Now.AddSeconds(120)
@@ -56,8 +55,8 @@ Public Class SiteFixture
         Next
     End Sub
 
-    Public Function NewBrowser() As Browser
-        Return New Browser("http://127.0.0.1:" & Port & "/UI/")
+    Public Function NewBrowser(Optional ByVal userAgent As String = Nothing) As Browser
+        Return New Browser("http://127.0.0.1:" & Port & "/UI/", userAgent)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -75,10 +74,11 @@ Public Class Browser
     Public Html As String
     Public Url As Uri
 
-    Public Sub New(ByVal baseUrl As String)
+    Public Sub New(ByVal baseUrl As String, Optional ByVal userAgent As String = Nothing)
         Dim handler As New HttpClientHandler()
         handler.CookieContainer = New CookieContainer()
         Client = New HttpClient(handler)
+        If userAgent IsNot Nothing Then Client.DefaultRequestHeaders.UserAgent.ParseAdd(userAgent)
         Client.BaseAddress = New Uri(baseUrl)
         Client.Timeout = TimeSpan.FromSeconds(120)
     End Sub

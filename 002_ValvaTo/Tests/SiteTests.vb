@@ -21,7 +21,13 @@ Public Class SiteTests
 
     <Fact>
     Public Sub AddTrainingCoursePageShowsItsForm()
-        Dim html As String = Site.NewBrowser().Get("AddTrainingCoursePage.aspx")
+        Dim html As String = Site.NewBrowser("Mozilla/5.0 (X11; Linux x86_64) AppleWebKit/537.36 (KHTML, like Gecko) Chrome/156.0.0.0 Safari/537.36").Get("AddTrainingCoursePage.aspx")
+        ' The page's script runs every validator it registers on submit: each needs its evaluation function.
+        Dim validators As Text.RegularExpressions.MatchCollection = Text.RegularExpressions.Regex.Matches(Text.RegularExpressions.Regex.Match(html, "Page_Validators = +new Array\((.*?)\);").Value, "getElementById \('([^']+)'\)")
+        Assert.NotEmpty(validators)
+        For Each v As Text.RegularExpressions.Match In validators
+            Assert.Contains(v.Groups(1).Value & ".evaluationfunction = """, html)
+        Next
         Assert.Contains("Course Code", html)
         Assert.Contains("name=""CourseCode""", html)
         Assert.Contains(">Save</a>", html)
@@ -73,6 +79,7 @@ Public Class SiteTests
         Dim html As String = Site.NewBrowser().Get("ShowTrainingCoursePage.aspx?TrainingCourse=SRC")
         Assert.Contains("Dock 7", html)
         Assert.Contains("Dock 8", html)
+        Assert.Matches("\(0 <span[^>]*>items<", Site.NewBrowser().Get("ShowTrainingCoursePage.aspx?TrainingCourse=SRX"))
     End Sub
 
     <Fact>
@@ -180,6 +187,9 @@ Public Class SiteTests
         b.Post("SearchButtonCtl$_Button", Fields("StartsWithTextBoxCtl", "", "SearchTextBoxTextBoxCtl", "inn Z"))
         Assert.Contains("Quinn Zed", b.Html)
         Assert.DoesNotContain("Person 1<", b.Html)
+        b.Post("SearchButtonCtl$_Button", Fields("SearchTextBoxTextBoxCtl", "LS07"))
+        Assert.DoesNotContain("Quinn Zed", b.Html)
+        b.Post("SearchButtonCtl$_Button", Fields("SearchTextBoxTextBoxCtl", "inn Z"))
         b.Post("ItemsTableRecordRepeater0$ctl00$SelectButton")
         Assert.Contains("updateTarget(""LS07"", ""Quinn Zed"");", b.Html)
     End Sub

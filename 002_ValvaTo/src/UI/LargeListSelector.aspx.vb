@@ -74,6 +74,8 @@ Public Class [LargeListSelector]
 
       ApplicationEventArgs.RegisterEventConsumer(Me.ItemsTable, Me.StartsWithCtl, False)
       ApplicationEventArgs.RegisterEventConsumer(Me.ItemsTable, Me.SearchTextBoxCtl, False)
+      Me.StartsWithCtl.SearchFields = Me.GetSearchFields()
+      Me.SearchTextBoxCtl.SearchFields = Me.GetSearchFields()
     End Sub
 
 	Private Sub Page_Init_ValidateUrlParams(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -65,9 +65,12 @@ namespace BaseClasses.Web.UI.WebControls
         }
     }
 
-    /// <summary>A validator of the text of a field control against its column.</summary>
+    /// <summary>A validator of the text of a field control against its column. It checks on the
+    /// server only: it has no client evaluation function to register.</summary>
     public abstract class FieldTextValidator : System.Web.UI.WebControls.BaseValidator
     {
+        protected override bool DetermineRenderUplevel() { return false; }
+
         protected override bool EvaluateIsValid()
         {
             var target = NamingContainer.FindControl(ControlToValidate);

@@ -107,9 +107,12 @@ namespace BaseClasses.Web.UI.WebControls
     }
 
     /// <summary>A search box: the text of its text box narrows its table control's rows to those
-    /// whose text columns hold it, or, where its ID starts with StartsWith, begin with it.</summary>
+    /// whose text columns, or the columns SearchFields names (separated by commas), hold it, or,
+    /// where its ID starts with StartsWith, begin with it.</summary>
     public class SearchTextControl : Control
     {
+        public string SearchFields { get; set; }
+
         public string SearchText
         {
             get
@@ -126,7 +129,9 @@ namespace BaseClasses.Web.UI.WebControls
             bool startsWith = ID != null && ID.StartsWith("StartsWith", StringComparison.OrdinalIgnoreCase);
             string pattern = (startsWith ? "" : "%") + text.Replace("%", "").Replace("_", "") + "%";
             SqlFilter filter = null;
-            foreach (var column in table.TableDefinition.ColumnList.OfType<StringColumn>())
+            var columns = string.IsNullOrEmpty(SearchFields) ? table.TableDefinition.ColumnList.OfType<StringColumn>()
+                : SearchFields.Split(',').Select(name => table.TableDefinition.ColumnList.GetByAnyName(name.Trim())).Where(c => c != null);
+            foreach (var column in columns)
                 filter = SqlFilter.Combine(filter, SqlFilter.Compare(column, "LIKE", pattern), "OR");
             return filter;
         }

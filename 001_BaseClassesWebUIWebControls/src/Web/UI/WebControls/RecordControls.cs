@@ -93,7 +93,7 @@ namespace BaseClasses.Web.UI.WebControls
 
     /// <summary>Lists the records of TableName a page at a time in its RecordRepeater, with its
     /// search, filters, sorting, paging, export, and new, edit, view and delete buttons. Inside a
-    /// record control it lists the rows that share that record's key.</summary>
+    /// record control it lists the rows that share that record's key, and none where it has no record.</summary>
     [ParseChildren(false), PersistChildren(true)]
     public class TableControl : Control, IRecordComponent, IEventConsumer
     {
@@ -137,7 +137,8 @@ namespace BaseClasses.Web.UI.WebControls
             SqlFilter filter = null;
             var parent = MiscUtils.FindAncestor<RecordControl>(this);
             var parentRecord = parent == null ? null : parent.GetRecordData(false) as IPrimaryKeyRecord;
-            if (parentRecord != null)
+            if (parent != null && parentRecord == null) filter = new SqlFilter("1 = 0");
+            else if (parentRecord != null)
                 foreach (var part in parentRecord.GetID().Elements)
                 {
                     var column = table.TableDefinition.ColumnList.GetByAnyName(part.Key);
