@@ -46,6 +46,10 @@ namespace BaseClasses.Tests
             Assert.True(Load(b, posted));
             Assert.False(a.Checked);
             Assert.True(b.Checked);
+
+            var single = InRow(page, "other", new BaseRadioButton { ID = "c" });
+            Assert.True(Load(single, new NameValueCollection { { single.UniqueID, "c" } }));
+            Assert.True(single.Checked);
         }
 
         [Fact]

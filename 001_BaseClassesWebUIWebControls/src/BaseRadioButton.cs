@@ -34,7 +34,8 @@ namespace BaseClasses.Web.UI.WebControls
         /// <param name="postCollection">The querystring NameValueCollection</param>
         /// <returns>True or False specifying whether the value of the control has changed or not.</returns>
         // This version disregards the post data key and looks up the group name,
-        // prefixed with the naming container part of the UniqueID.
+        // prefixed with the naming container part of the UniqueID, or the UniqueID itself
+        // where no group name is set.
         // We specifically scan for the radiobutton with the "user" name, that is,
         // the value that was assigned in the "value" attribute of the control.
         protected virtual bool IPostBackDataHandler_LoadPostData(string postDataKey, NameValueCollection postCollection) {
@@ -68,6 +69,7 @@ namespace BaseClasses.Web.UI.WebControls
                 string groupId = GroupName;
 
                 string uniqueId = UniqueID;
+                if (string.IsNullOrEmpty(groupId)) return uniqueId;
                 int index = uniqueId.LastIndexOf(IdSeparator);
                 if (index >= 0) {
                     groupId = uniqueId.Substring(0, index+1) + groupId;

@@ -213,12 +213,15 @@ Public Class SiteTests
         b.Get("SignInPage.aspx")
         b.Post("SignInControl$LoginButton$_Button", Fields("SignInControl$UserName", "admin", "SignInControl$Password", "wrong"))
         Assert.Contains("SignInPage.aspx", b.Url.ToString())
-        Assert.Contains("Invalid login information.", b.Html)
+        Assert.Contains("Invalid login information.<br>Please", b.Html)
         Assert.Contains("value=""admin""", b.Html)
         b.Post("SignInControl$LoginButton$_Button", Fields("SignInControl$UserName", "", "SignInControl$Password", ""))
         Assert.Contains("SignInPage.aspx", b.Url.ToString())
         b.Post("SignInControl$LoginButton$_Button", Fields("SignInControl$UserName", "admin", "SignInControl$Password", "admin"))
         Assert.Contains("ShowTrainingCourseTablePage.aspx", b.Url.ToString())
+
+        b.Get("SignInPage.aspx?Message=" & Uri.EscapeDataString("Names & passwords are case-sensitive."))
+        Assert.Contains("Names &amp; passwords are case-sensitive.", b.Html)
 
         b.Get("SignInPage.aspx?URL=ShowTrainingRequestTablePage.aspx")
         b.Post("SignInControl$LoginButton$_Button", Fields("SignInControl$UserName", "admin", "SignInControl$Password", "admin"))

@@ -150,7 +150,7 @@ Public Class SignIn_Control
         End If
 
         If msg <> "" Then
-            Me.LoginMsg.Text = msg
+            Me.LoginMsg.Text = Server.HtmlEncode(msg).Replace("&lt;br&gt;", "<br>")
         Else
             If SuccessURL <> "" Then
                 Me.LoginMsg.Text = "You do not have a valid session.<br> Please sign in to continue."
@@ -252,7 +252,7 @@ Public Class SignIn_Control
         End If
 
         If Not userName Is Nothing AndAlso userName.Trim <> "" Then
-            tempSuccessURL += "&UserName=" + userName.Trim
+            tempSuccessURL += "&UserName=" + Server.UrlEncode(userName.Trim)
         End If
         tempSuccessURL = tempSuccessURL & "&mode=yes"
         SystemUtils.shouldRollBackTransaction = True
