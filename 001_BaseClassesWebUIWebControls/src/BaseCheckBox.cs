@@ -36,11 +36,11 @@ namespace BaseClasses.Web.UI.WebControls
         // This version reads the value from the posted collection under the given post data key.
         protected virtual bool IPostBackDataHandler_LoadPostData(string postDataKey, NameValueCollection postCollection)
         {
-            string str = postCollection[postDataKey];
-            bool flag  = (str != null) ? str.Length > 0 : false;
-            bool flag2 = flag != this.Checked;
-            this.Checked = flag;
-            return flag2;
+            string postedValue = postCollection[postDataKey];
+            bool isChecked = (postedValue != null) ? postedValue.Length > 0 : false;
+            bool changed = isChecked != this.Checked;
+            this.Checked = isChecked;
+            return changed;
         }
             
         /// <summary>
