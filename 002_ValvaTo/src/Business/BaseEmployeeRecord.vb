@@ -71,7 +71,7 @@ Public Class BaseEmployeeRecord
 	''' ColumnValue itself.
 	''' </summary>
 	Public Function GetEmployeeNoFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.EmployeeNoColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.EmployeeNoColumn).ToString()
 	End Function
 	
 	
@@ -102,7 +102,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetFullNameFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.FullNameColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.FullNameColumn).ToString()
 	End Function
 	
 	
@@ -132,7 +132,7 @@ Public Class BaseEmployeeRecord
 	''' difference matters.
 	''' </summary>
 	Public Function GetHireStartDateFieldValue() As System.DateTime
-		Return CType(Me.GetValue(TableUtils.HireStartDateColumn).ToDateTime(), System.DateTime)
+		Return Me.GetValue(TableUtils.HireStartDateColumn).ToDateTime()
 	End Function
 	
 	
@@ -171,7 +171,7 @@ Public Class BaseEmployeeRecord
 	''' HireStartDate.
 	''' </summary>
 	Public Function GetHireEndDateFieldValue() As System.DateTime
-		Return CType(Me.GetValue(TableUtils.HireEndDateColumn).ToDateTime(), System.DateTime)
+		Return Me.GetValue(TableUtils.HireEndDateColumn).ToDateTime()
 	End Function
 	
 	
@@ -205,7 +205,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetSocialSecurityNoFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.SocialSecurityNoColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.SocialSecurityNoColumn).ToString()
 	End Function
 	
 	
@@ -230,7 +230,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetDriverLicenseNoFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.DriverLicenseNoColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.DriverLicenseNoColumn).ToString()
 	End Function
 	
 	
@@ -255,7 +255,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetHealthCareNoFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.HealthCareNoColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.HealthCareNoColumn).ToString()
 	End Function
 	
 	
@@ -280,7 +280,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetGroupCodeFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.GroupCodeColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.GroupCodeColumn).ToString()
 	End Function
 	
 	
@@ -309,7 +309,7 @@ Public Class BaseEmployeeRecord
 	''' the Double, Decimal or Long overloads.
 	''' </summary>
 	Public Function GetCurrentPositionIDFieldValue() As Short
-		Return CType(Me.GetValue(TableUtils.CurrentPositionIDColumn).ToInt16(), Short)
+		Return Me.GetValue(TableUtils.CurrentPositionIDColumn).ToInt16()
 	End Function
 	
 	
@@ -371,7 +371,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetWageTypeFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.WageTypeColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.WageTypeColumn).ToString()
 	End Function
 	
 	
@@ -396,7 +396,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetDepartmentCodeFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.DepartmentCodeColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.DepartmentCodeColumn).ToString()
 	End Function
 	
 	
@@ -421,7 +421,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetNotesFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.NotesColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.NotesColumn).ToString()
 	End Function
 	
 	
@@ -446,7 +446,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetMaritalStatusFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.MaritalStatusColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.MaritalStatusColumn).ToString()
 	End Function
 	
 	
@@ -471,7 +471,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetGenderFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.GenderColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.GenderColumn).ToString()
 	End Function
 	
 	
@@ -496,7 +496,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetBloodTypeFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.BloodTypeColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.BloodTypeColumn).ToString()
 	End Function
 	
 	
@@ -525,7 +525,7 @@ Public Class BaseEmployeeRecord
 	''' GetBirthDateValue for the raw ColumnValue.
 	''' </summary>
 	Public Function GetBirthDateFieldValue() As System.DateTime
-		Return CType(Me.GetValue(TableUtils.BirthDateColumn).ToDateTime(), System.DateTime)
+		Return Me.GetValue(TableUtils.BirthDateColumn).ToDateTime()
 	End Function
 	
 	
@@ -559,7 +559,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetHobbysFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.HobbysColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.HobbysColumn).ToString()
 	End Function
 	
 	
@@ -584,7 +584,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetStreetFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.StreetColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.StreetColumn).ToString()
 	End Function
 	
 	
@@ -609,7 +609,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetApartmentFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.ApartmentColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.ApartmentColumn).ToString()
 	End Function
 	
 	
@@ -634,7 +634,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetCityFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.CityColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.CityColumn).ToString()
 	End Function
 	
 	
@@ -659,7 +659,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetStateFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.StateColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.StateColumn).ToString()
 	End Function
 	
 	
@@ -684,7 +684,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetCountryFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.CountryColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.CountryColumn).ToString()
 	End Function
 	
 	
@@ -709,7 +709,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetZipFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.ZipColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.ZipColumn).ToString()
 	End Function
 	
 	
@@ -734,7 +734,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetOfficePhoneFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.OfficePhoneColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.OfficePhoneColumn).ToString()
 	End Function
 	
 	
@@ -759,7 +759,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetPhoneExtFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.PhoneExtColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.PhoneExtColumn).ToString()
 	End Function
 	
 	
@@ -784,7 +784,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetHomePhoneFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.HomePhoneColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.HomePhoneColumn).ToString()
 	End Function
 	
 	
@@ -809,7 +809,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetCellPhoneFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.CellPhoneColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.CellPhoneColumn).ToString()
 	End Function
 	
 	
@@ -834,7 +834,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetEMailFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.EMailColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.EMailColumn).ToString()
 	End Function
 	
 	
@@ -859,7 +859,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetPersonalWebPageFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.PersonalWebPageColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.PersonalWebPageColumn).ToString()
 	End Function
 	
 	
@@ -884,7 +884,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetEmergencyContactNameFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.EmergencyContactNameColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.EmergencyContactNameColumn).ToString()
 	End Function
 	
 	
@@ -909,7 +909,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetEmergencyPhone1FieldValue() As String
-		Return CType(Me.GetValue(TableUtils.EmergencyPhone1Column).ToString(), String)
+		Return Me.GetValue(TableUtils.EmergencyPhone1Column).ToString()
 	End Function
 	
 	
@@ -934,7 +934,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetEmergencyPhone2FieldValue() As String
-		Return CType(Me.GetValue(TableUtils.EmergencyPhone2Column).ToString(), String)
+		Return Me.GetValue(TableUtils.EmergencyPhone2Column).ToString()
 	End Function
 	
 	
@@ -959,7 +959,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetEmergencyNoteFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.EmergencyNoteColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.EmergencyNoteColumn).ToString()
 	End Function
 	
 	
@@ -984,7 +984,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetExplanation1FieldValue() As String
-		Return CType(Me.GetValue(TableUtils.Explanation1Column).ToString(), String)
+		Return Me.GetValue(TableUtils.Explanation1Column).ToString()
 	End Function
 	
 	
@@ -1009,7 +1009,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetExplanation2FieldValue() As String
-		Return CType(Me.GetValue(TableUtils.Explanation2Column).ToString(), String)
+		Return Me.GetValue(TableUtils.Explanation2Column).ToString()
 	End Function
 	
 	
@@ -1034,7 +1034,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetMedicalInformationFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.MedicalInformationColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.MedicalInformationColumn).ToString()
 	End Function
 	
 	
@@ -1059,7 +1059,7 @@ Public Class BaseEmployeeRecord
 	
 	
 	Public Function GetOtherInformationFieldValue() As String
-		Return CType(Me.GetValue(TableUtils.OtherInformationColumn).ToString(), String)
+		Return Me.GetValue(TableUtils.OtherInformationColumn).ToString()
 	End Function
 	
 	
@@ -1091,7 +1091,7 @@ Public Class BaseEmployeeRecord
 	''' </summary>
 	Public Property EmployeeNo() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.EmployeeNoColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.EmployeeNoColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1105,7 +1105,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property FullName() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.FullNameColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.FullNameColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1123,7 +1123,7 @@ Public Class BaseEmployeeRecord
 	''' </summary>
 	Public Property HireStartDate() As System.DateTime
 		Get
-			Return CType(Me.GetValue(TableUtils.HireStartDateColumn).ToDateTime(), System.DateTime)
+			Return Me.GetValue(TableUtils.HireStartDateColumn).ToDateTime()
 		End Get
 		Set (ByVal val As System.DateTime)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1141,7 +1141,7 @@ Public Class BaseEmployeeRecord
 	''' </summary>
 	Public Property HireEndDate() As System.DateTime
 		Get
-			Return CType(Me.GetValue(TableUtils.HireEndDateColumn).ToDateTime(), System.DateTime)
+			Return Me.GetValue(TableUtils.HireEndDateColumn).ToDateTime()
 		End Get
 		Set (ByVal val As System.DateTime)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1155,7 +1155,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property SocialSecurityNo() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.SocialSecurityNoColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.SocialSecurityNoColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1169,7 +1169,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property DriverLicenseNo() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.DriverLicenseNoColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.DriverLicenseNoColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1183,7 +1183,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property HealthCareNo() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.HealthCareNoColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.HealthCareNoColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1197,7 +1197,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property GroupCode() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.GroupCodeColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.GroupCodeColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1215,7 +1215,7 @@ Public Class BaseEmployeeRecord
 	''' </summary>
 	Public Property CurrentPositionID() As Short
 		Get
-			Return CType(Me.GetValue(TableUtils.CurrentPositionIDColumn).ToInt16(), Short)
+			Return Me.GetValue(TableUtils.CurrentPositionIDColumn).ToInt16()
 		End Get
 		Set (ByVal val As Short)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1229,7 +1229,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property WageType() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.WageTypeColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.WageTypeColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1243,7 +1243,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property DepartmentCode() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.DepartmentCodeColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.DepartmentCodeColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1257,7 +1257,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Notes() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.NotesColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.NotesColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1271,7 +1271,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property MaritalStatus() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.MaritalStatusColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.MaritalStatusColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1285,7 +1285,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Gender() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.GenderColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.GenderColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1299,7 +1299,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property BloodType() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.BloodTypeColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.BloodTypeColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1313,7 +1313,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property BirthDate() As System.DateTime
 		Get
-			Return CType(Me.GetValue(TableUtils.BirthDateColumn).ToDateTime(), System.DateTime)
+			Return Me.GetValue(TableUtils.BirthDateColumn).ToDateTime()
 		End Get
 		Set (ByVal val As System.DateTime)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1327,7 +1327,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Hobbys() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.HobbysColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.HobbysColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1341,7 +1341,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Street() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.StreetColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.StreetColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1355,7 +1355,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Apartment() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.ApartmentColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.ApartmentColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1369,7 +1369,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property City() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.CityColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.CityColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1383,7 +1383,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property State() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.StateColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.StateColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1397,7 +1397,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Country() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.CountryColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.CountryColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1411,7 +1411,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Zip() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.ZipColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.ZipColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1425,7 +1425,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property OfficePhone() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.OfficePhoneColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.OfficePhoneColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1439,7 +1439,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property PhoneExt() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.PhoneExtColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.PhoneExtColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1453,7 +1453,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property HomePhone() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.HomePhoneColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.HomePhoneColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1467,7 +1467,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property CellPhone() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.CellPhoneColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.CellPhoneColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1481,7 +1481,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property EMail() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.EMailColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.EMailColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1495,7 +1495,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property PersonalWebPage() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.PersonalWebPageColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.PersonalWebPageColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1509,7 +1509,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property EmergencyContactName() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.EmergencyContactNameColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.EmergencyContactNameColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1523,7 +1523,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property EmergencyPhone1() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.EmergencyPhone1Column).ToString(), String)
+			Return Me.GetValue(TableUtils.EmergencyPhone1Column).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1537,7 +1537,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property EmergencyPhone2() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.EmergencyPhone2Column).ToString(), String)
+			Return Me.GetValue(TableUtils.EmergencyPhone2Column).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1551,7 +1551,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property EmergencyNote() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.EmergencyNoteColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.EmergencyNoteColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1565,7 +1565,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Explanation1() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.Explanation1Column).ToString(), String)
+			Return Me.GetValue(TableUtils.Explanation1Column).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1579,7 +1579,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property Explanation2() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.Explanation2Column).ToString(), String)
+			Return Me.GetValue(TableUtils.Explanation2Column).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1593,7 +1593,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property MedicalInformation() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.MedicalInformationColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.MedicalInformationColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)
@@ -1607,7 +1607,7 @@ Public Class BaseEmployeeRecord
 	
 	Public Property OtherInformation() As String
 		Get
-			Return CType(Me.GetValue(TableUtils.OtherInformationColumn).ToString(), String)
+			Return Me.GetValue(TableUtils.OtherInformationColumn).ToString()
 		End Get
 		Set (ByVal val As String)
 			Dim colValue As New BaseClasses.Data.ColumnValue(val)

@@ -76,7 +76,7 @@ Namespace Business
             Me.DataAdapter = New ValvaTo.Data.EmployeeSqlTable
             ' The cast requires EmployeeSqlTable to be a MicrosoftDynamicSQLAdapter. Any other
             ' adapter type throws InvalidCastException here, during construction of the table.
-            CType(Me.DataAdapter, BaseClasses.Data.SqlProvider.MicrosoftDynamicSQLAdapter).ConnectionName = Me.ConnectionName
+            Me.DataAdapter.ConnectionName = Me.ConnectionName
             ' Runs only after the adapter exists. The metadata is taken from the adapter, not from
             ' the XML.
             Me.TableDefinition.AdapterMetaData = Me.DataAdapter.AdapterMetaData
@@ -108,7 +108,7 @@ Namespace Business
             Get
                 ' Only UniqueName is needed, so the cast is to BaseColumn and works for any column
                 ' type.
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(0), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(0).UniqueName
             End Get
         End Property
 
@@ -120,7 +120,7 @@ Namespace Business
 
         Public Shared ReadOnly Property FullNameName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(1), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(1).UniqueName
             End Get
         End Property
 
@@ -132,7 +132,7 @@ Namespace Business
 
         Public Shared ReadOnly Property HireStartDateName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(2), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(2).UniqueName
             End Get
         End Property
 
@@ -144,7 +144,7 @@ Namespace Business
 
         Public Shared ReadOnly Property HireEndDateName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(3), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(3).UniqueName
             End Get
         End Property
 
@@ -156,7 +156,7 @@ Namespace Business
 
         Public Shared ReadOnly Property SocialSecurityNoName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(4), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(4).UniqueName
             End Get
         End Property
 
@@ -168,7 +168,7 @@ Namespace Business
 
         Public Shared ReadOnly Property DriverLicenseNoName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(5), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(5).UniqueName
             End Get
         End Property
 
@@ -180,7 +180,7 @@ Namespace Business
 
         Public Shared ReadOnly Property HealthCareNoName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(6), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(6).UniqueName
             End Get
         End Property
 
@@ -192,7 +192,7 @@ Namespace Business
 
         Public Shared ReadOnly Property GroupCodeName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(7), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(7).UniqueName
             End Get
         End Property
 
@@ -207,7 +207,7 @@ Namespace Business
 
         Public Shared ReadOnly Property CurrentPositionIDName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(8), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(8).UniqueName
             End Get
         End Property
 
@@ -219,7 +219,7 @@ Namespace Business
 
         Public Shared ReadOnly Property WageTypeName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(9), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(9).UniqueName
             End Get
         End Property
 
@@ -231,7 +231,7 @@ Namespace Business
 
         Public Shared ReadOnly Property DepartmentCodeName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(10), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(10).UniqueName
             End Get
         End Property
 
@@ -243,7 +243,7 @@ Namespace Business
 
         Public Shared ReadOnly Property NotesName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(11), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(11).UniqueName
             End Get
         End Property
 
@@ -255,7 +255,7 @@ Namespace Business
 
         Public Shared ReadOnly Property MaritalStatusName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(12), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(12).UniqueName
             End Get
         End Property
 
@@ -267,7 +267,7 @@ Namespace Business
 
         Public Shared ReadOnly Property GenderName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(13), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(13).UniqueName
             End Get
         End Property
 
@@ -279,7 +279,7 @@ Namespace Business
 
         Public Shared ReadOnly Property BloodTypeName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(14), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(14).UniqueName
             End Get
         End Property
 
@@ -291,7 +291,7 @@ Namespace Business
 
         Public Shared ReadOnly Property BirthDateName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(15), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(15).UniqueName
             End Get
         End Property
 
@@ -303,7 +303,7 @@ Namespace Business
 
         Public Shared ReadOnly Property HobbysName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(16), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(16).UniqueName
             End Get
         End Property
 
@@ -315,7 +315,7 @@ Namespace Business
 
         Public Shared ReadOnly Property StreetName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(17), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(17).UniqueName
             End Get
         End Property
 
@@ -327,7 +327,7 @@ Namespace Business
 
         Public Shared ReadOnly Property ApartmentName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(18), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(18).UniqueName
             End Get
         End Property
 
@@ -339,7 +339,7 @@ Namespace Business
 
         Public Shared ReadOnly Property CityName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(19), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(19).UniqueName
             End Get
         End Property
 
@@ -354,7 +354,7 @@ Namespace Business
 
         Public Shared ReadOnly Property StateName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(20), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(20).UniqueName
             End Get
         End Property
 
@@ -366,7 +366,7 @@ Namespace Business
 
         Public Shared ReadOnly Property CountryName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(21), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(21).UniqueName
             End Get
         End Property
 
@@ -381,7 +381,7 @@ Namespace Business
 
         Public Shared ReadOnly Property ZipName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(22), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(22).UniqueName
             End Get
         End Property
 
@@ -393,7 +393,7 @@ Namespace Business
 
         Public Shared ReadOnly Property OfficePhoneName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(23), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(23).UniqueName
             End Get
         End Property
 
@@ -405,7 +405,7 @@ Namespace Business
 
         Public Shared ReadOnly Property PhoneExtName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(24), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(24).UniqueName
             End Get
         End Property
 
@@ -417,7 +417,7 @@ Namespace Business
 
         Public Shared ReadOnly Property HomePhoneName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(25), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(25).UniqueName
             End Get
         End Property
 
@@ -429,7 +429,7 @@ Namespace Business
 
         Public Shared ReadOnly Property CellPhoneName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(26), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(26).UniqueName
             End Get
         End Property
 
@@ -441,7 +441,7 @@ Namespace Business
 
         Public Shared ReadOnly Property EMailName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(27), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(27).UniqueName
             End Get
         End Property
 
@@ -453,7 +453,7 @@ Namespace Business
 
         Public Shared ReadOnly Property PersonalWebPageName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(28), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(28).UniqueName
             End Get
         End Property
 
@@ -465,7 +465,7 @@ Namespace Business
 
         Public Shared ReadOnly Property EmergencyContactNameName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(29), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(29).UniqueName
             End Get
         End Property
 
@@ -477,7 +477,7 @@ Namespace Business
 
         Public Shared ReadOnly Property EmergencyPhone1Name() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(30), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(30).UniqueName
             End Get
         End Property
 
@@ -489,7 +489,7 @@ Namespace Business
 
         Public Shared ReadOnly Property EmergencyPhone2Name() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(31), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(31).UniqueName
             End Get
         End Property
 
@@ -501,7 +501,7 @@ Namespace Business
 
         Public Shared ReadOnly Property EmergencyNoteName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(32), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(32).UniqueName
             End Get
         End Property
 
@@ -513,7 +513,7 @@ Namespace Business
 
         Public Shared ReadOnly Property Explanation1Name() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(33), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(33).UniqueName
             End Get
         End Property
 
@@ -525,7 +525,7 @@ Namespace Business
 
         Public Shared ReadOnly Property Explanation2Name() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(34), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(34).UniqueName
             End Get
         End Property
 
@@ -537,7 +537,7 @@ Namespace Business
 
         Public Shared ReadOnly Property MedicalInformationName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(35), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(35).UniqueName
             End Get
         End Property
 
@@ -549,7 +549,7 @@ Namespace Business
 
         Public Shared ReadOnly Property OtherInformationName() As String
             Get
-                Return CType(EmployeeTable.Instance.TableDefinition.ColumnList(36), BaseClasses.Data.BaseColumn).UniqueName
+                Return EmployeeTable.Instance.TableDefinition.ColumnList(36).UniqueName
             End Get
         End Property
 

@@ -60,7 +60,7 @@ Public Class BaseTrainingCourseTable
 	
 		' DirectCast throws InvalidCastException unless the adapter derives from
 		' MicrosoftDynamicSQLAdapter.
-		DirectCast(DataAdapter, BaseClasses.Data.SqlProvider.MicrosoftDynamicSQLAdapter).ConnectionName = ConnectionName		
+		DataAdapter.ConnectionName = ConnectionName		
         ' This runs last so the table definition receives the metadata of the adapter just
         ' configured.
         Me.TableDefinition.AdapterMetaData = DataAdapter.AdapterMetaData
@@ -216,17 +216,17 @@ Public Class BaseTrainingCourseTable
         ' supplied.
         Dim ipkrec As BaseClasses.IPrimaryKeyRecord = Me.CreateRecord
 		
-        CType(ipkrec, IRecord).SetString(CourseCodeValue, CourseCodeColumn)
-        CType(ipkrec, IRecord).SetString(CourseNameValue, CourseNameColumn)
-        CType(ipkrec, IRecord).SetString(CourseTypeCodeValue, CourseTypeCodeColumn)
-        CType(ipkrec, IRecord).SetString(DurationValue, DurationColumn)
-        CType(ipkrec, IRecord).SetString(RefStandardValue, RefStandardColumn)
-        CType(ipkrec, IRecord).SetString(TrainingGoalsValue, TrainingGoalsColumn)
-        CType(ipkrec, IRecord).SetString(RecertificationValue, RecertificationColumn)
-        CType(ipkrec, IRecord).SetString(ExplanationsValue, ExplanationsColumn)
+        ipkrec.SetString(CourseCodeValue, CourseCodeColumn)
+        ipkrec.SetString(CourseNameValue, CourseNameColumn)
+        ipkrec.SetString(CourseTypeCodeValue, CourseTypeCodeColumn)
+        ipkrec.SetString(DurationValue, DurationColumn)
+        ipkrec.SetString(RefStandardValue, RefStandardColumn)
+        ipkrec.SetString(TrainingGoalsValue, TrainingGoalsColumn)
+        ipkrec.SetString(RecertificationValue, RecertificationColumn)
+        ipkrec.SetString(ExplanationsValue, ExplanationsColumn)
 
         ' All fields are set before Create writes the row, and the key is read only after that.
-        CType(ipkrec, IRecord).Create()
+        ipkrec.Create()
         Return ipkrec.GetID
     End Function
 	

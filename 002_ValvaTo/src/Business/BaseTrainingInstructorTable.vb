@@ -54,7 +54,7 @@ Public Class BaseTrainingInstructorTable
 	
 		' DirectCast throws InvalidCastException unless the adapter derives from
 		' MicrosoftDynamicSQLAdapter.
-		DirectCast(DataAdapter, BaseClasses.Data.SqlProvider.MicrosoftDynamicSQLAdapter).ConnectionName = ConnectionName		
+		DataAdapter.ConnectionName = ConnectionName		
         Me.TableDefinition.AdapterMetaData = DataAdapter.AdapterMetaData
 
     end sub
@@ -127,11 +127,11 @@ Public Class BaseTrainingInstructorTable
         ' read after that.
         Dim ipkrec As BaseClasses.IPrimaryKeyRecord = Me.CreateRecord
 		
-        CType(ipkrec, IRecord).SetString(InstructorCodeValue, InstructorCodeColumn)
-        CType(ipkrec, IRecord).SetString(InstructorNameValue, InstructorNameColumn)
-        CType(ipkrec, IRecord).SetString(NotesValue, NotesColumn)
+        ipkrec.SetString(InstructorCodeValue, InstructorCodeColumn)
+        ipkrec.SetString(InstructorNameValue, InstructorNameColumn)
+        ipkrec.SetString(NotesValue, NotesColumn)
 
-        CType(ipkrec, IRecord).Create()
+        ipkrec.Create()
         Return ipkrec.GetID
     End Function
 	

@@ -24,7 +24,7 @@ Public Class BaseTrainingRequestRecord
   ''' through one column set.
   ''' </summary>
   Protected Sub New()
-    MyBase.New(CType(TableUtils, PrimaryKeyTable))
+    MyBase.New(TableUtils)
   End Sub
 
 
@@ -33,7 +33,7 @@ Public Class BaseTrainingRequestRecord
   ''' record and TableUtils must therefore describe the same columns.
   ''' </summary>
   Protected Sub New(ByVal record As PrimaryKeyRecord)
-    MyBase.New(record, CType(TableUtils,PrimaryKeyTable))
+    MyBase.New(record, TableUtils)
   End Sub
 
 #End Region
@@ -54,7 +54,7 @@ Public Class BaseTrainingRequestRecord
   Public Function GetRequestIDFieldValue() As Integer
     ' ToInt32 already yields an Integer, so the CType changes nothing. The result matches the
     ' RequestID property.
-    Return CType(Me.GetValue(TableUtils.RequestIDColumn).ToInt32(), Integer)
+    Return Me.GetValue(TableUtils.RequestIDColumn).ToInt32()
   End Function
 
   
@@ -67,7 +67,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the EmployeeNo for EmployeeNoField
     '
   Public Function GetEmployeeNoFieldValue() As String
-    Return CType(Me.GetValue(TableUtils.EmployeeNoColumn).ToString(), String)
+    Return Me.GetValue(TableUtils.EmployeeNoColumn).ToString()
   End Function
 
     ' 
@@ -99,7 +99,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the RequestDate for RequestDateField
     '
   Public Function GetRequestDateFieldValue() As Date
-    Return CType(Me.GetValue(TableUtils.RequestDateColumn).ToDateTime(), Date)
+    Return Me.GetValue(TableUtils.RequestDateColumn).ToDateTime()
   End Function
 
     ' 
@@ -136,7 +136,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the CourseCode for CourseCodeField
     '
   Public Function GetCourseCodeFieldValue() As String
-    Return CType(Me.GetValue(TableUtils.CourseCodeColumn).ToString(), String)
+    Return Me.GetValue(TableUtils.CourseCodeColumn).ToString()
   End Function
 
     ' 
@@ -164,7 +164,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the Instructor for InstructorField
     '
   Public Function GetInstructorFieldValue() As String
-    Return CType(Me.GetValue(TableUtils.InstructorColumn).ToString(), String)
+    Return Me.GetValue(TableUtils.InstructorColumn).ToString()
   End Function
 
     ' 
@@ -192,7 +192,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the Location for LocationField
     '
   Public Function GetLocationFieldValue() As String
-    Return CType(Me.GetValue(TableUtils.LocationColumn).ToString(), String)
+    Return Me.GetValue(TableUtils.LocationColumn).ToString()
   End Function
 
     ' 
@@ -220,7 +220,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the TrainingTypeCode for TrainingTypeCodeField
     '
   Public Function GetTrainingTypeCodeFieldValue() As String
-    Return CType(Me.GetValue(TableUtils.TrainingTypeCodeColumn).ToString(), String)
+    Return Me.GetValue(TableUtils.TrainingTypeCodeColumn).ToString()
   End Function
 
     ' 
@@ -248,7 +248,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the ScheduledStartDate for ScheduledStartDateField
     '
   Public Function GetScheduledStartDateFieldValue() As Date
-    Return CType(Me.GetValue(TableUtils.ScheduledStartDateColumn).ToDateTime(), Date)
+    Return Me.GetValue(TableUtils.ScheduledStartDateColumn).ToDateTime()
   End Function
 
     ' 
@@ -284,7 +284,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the ScheduledEndDate for ScheduledEndDateField
     '
   Public Function GetScheduledEndDateFieldValue() As Date
-    Return CType(Me.GetValue(TableUtils.ScheduledEndDateColumn).ToDateTime(), Date)
+    Return Me.GetValue(TableUtils.ScheduledEndDateColumn).ToDateTime()
   End Function
 
     ' 
@@ -322,7 +322,7 @@ Public Class BaseTrainingRequestRecord
   Public Function GetBudgetCostFieldValue() As Double
     ' Reads always come back as a Double, whichever overload stored the value. A Decimal such as
     ' 0.1 has no exact Double form, so it returns as the nearest Double.
-    Return CType(Me.GetValue(TableUtils.BudgetCostColumn).ToDouble(), Double)
+    Return Me.GetValue(TableUtils.BudgetCostColumn).ToDouble()
   End Function
 
     ' 
@@ -379,7 +379,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the CourseNotes for CourseNotesField
     '
   Public Function GetCourseNotesFieldValue() As String
-    Return CType(Me.GetValue(TableUtils.CourseNotesColumn).ToString(), String)
+    Return Me.GetValue(TableUtils.CourseNotesColumn).ToString()
   End Function
 
     ' 
@@ -409,7 +409,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the Approval1 for Approval1Field
     '
   Public Function GetApproval1FieldValue() As String
-    Return CType(Me.GetValue(TableUtils.Approval1Column).ToString(), String)
+    Return Me.GetValue(TableUtils.Approval1Column).ToString()
   End Function
 
     ' 
@@ -438,7 +438,7 @@ Public Class BaseTrainingRequestRecord
     '
   Public Function GetApproval1DateFieldValue() As Date
     ' Date is System.DateTime, so the value carries no time zone from this class.
-    Return CType(Me.GetValue(TableUtils.Approval1DateColumn).ToDateTime(), Date)
+    Return Me.GetValue(TableUtils.Approval1DateColumn).ToDateTime()
   End Function
 
     ' 
@@ -476,7 +476,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the Approval2 for Approval2Field
     '
   Public Function GetApproval2FieldValue() As String
-    Return CType(Me.GetValue(TableUtils.Approval2Column).ToString(), String)
+    Return Me.GetValue(TableUtils.Approval2Column).ToString()
   End Function
 
     ' 
@@ -504,7 +504,7 @@ Public Class BaseTrainingRequestRecord
     ' Get the value of the Approval2Date for Approval2DateField
     '
   Public Function GetApproval2DateFieldValue() As Date
-    Return CType(Me.GetValue(TableUtils.Approval2DateColumn).ToDateTime(), Date)
+    Return Me.GetValue(TableUtils.Approval2DateColumn).ToDateTime()
   End Function
 
     ' 
@@ -537,7 +537,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public ReadOnly Property RequestID() As Integer
         Get
-            Return CType(Me.GetValue(TableUtils.RequestIDColumn).ToInt32(),Integer)
+            Return Me.GetValue(TableUtils.RequestIDColumn).ToInt32()
         End Get
     End Property
     
@@ -547,7 +547,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public Property EmployeeNo() As String
         Get
-            Return CType(Me.GetValue(TableUtils.EmployeeNoColumn).ToString(),String)
+            Return Me.GetValue(TableUtils.EmployeeNoColumn).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -557,7 +557,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property RequestDate() As Date
         Get
-            Return CType(Me.GetValue(TableUtils.RequestDateColumn).ToDateTime(),Date)
+            Return Me.GetValue(TableUtils.RequestDateColumn).ToDateTime()
         End Get
         Set(ByVal Value As Date)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -567,7 +567,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property CourseCode() As String
         Get
-            Return CType(Me.GetValue(TableUtils.CourseCodeColumn).ToString(),String)
+            Return Me.GetValue(TableUtils.CourseCodeColumn).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -577,7 +577,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property Instructor() As String
         Get
-            Return CType(Me.GetValue(TableUtils.InstructorColumn).ToString(),String)
+            Return Me.GetValue(TableUtils.InstructorColumn).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -587,7 +587,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property Location() As String
         Get
-            Return CType(Me.GetValue(TableUtils.LocationColumn).ToString(),String)
+            Return Me.GetValue(TableUtils.LocationColumn).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -597,7 +597,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property TrainingTypeCode() As String
         Get
-            Return CType(Me.GetValue(TableUtils.TrainingTypeCodeColumn).ToString(),String)
+            Return Me.GetValue(TableUtils.TrainingTypeCodeColumn).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -611,7 +611,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public Property ScheduledStartDate() As Date
         Get
-            Return CType(Me.GetValue(TableUtils.ScheduledStartDateColumn).ToDateTime(),Date)
+            Return Me.GetValue(TableUtils.ScheduledStartDateColumn).ToDateTime()
         End Get
         Set(ByVal Value As Date)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -621,7 +621,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property ScheduledEndDate() As Date
         Get
-            Return CType(Me.GetValue(TableUtils.ScheduledEndDateColumn).ToDateTime(),Date)
+            Return Me.GetValue(TableUtils.ScheduledEndDateColumn).ToDateTime()
         End Get
         Set(ByVal Value As Date)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -635,7 +635,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public Property BudgetCost() As Double
         Get
-            Return CType(Me.GetValue(TableUtils.BudgetCostColumn).ToDouble(),Double)
+            Return Me.GetValue(TableUtils.BudgetCostColumn).ToDouble()
         End Get
         Set(ByVal Value As Double)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -649,7 +649,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public Property CourseNotes() As String
         Get
-            Return CType(Me.GetValue(TableUtils.CourseNotesColumn).ToString(),String)
+            Return Me.GetValue(TableUtils.CourseNotesColumn).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -659,7 +659,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property Approval1() As String
         Get
-            Return CType(Me.GetValue(TableUtils.Approval1Column).ToString(),String)
+            Return Me.GetValue(TableUtils.Approval1Column).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -673,7 +673,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public Property Approval1Date() As Date
         Get
-            Return CType(Me.GetValue(TableUtils.Approval1DateColumn).ToDateTime(),Date)
+            Return Me.GetValue(TableUtils.Approval1DateColumn).ToDateTime()
         End Get
         Set(ByVal Value As Date)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -683,7 +683,7 @@ Public Class BaseTrainingRequestRecord
         
     Public Property Approval2() As String
         Get
-            Return CType(Me.GetValue(TableUtils.Approval2Column).ToString(),String)
+            Return Me.GetValue(TableUtils.Approval2Column).ToString()
         End Get
         Set(ByVal Value As String)
             Dim c As ColumnValue = New ColumnValue(Value)
@@ -697,7 +697,7 @@ Public Class BaseTrainingRequestRecord
     ''' </summary>
     Public Property Approval2Date() As Date
         Get
-            Return CType(Me.GetValue(TableUtils.Approval2DateColumn).ToDateTime(),Date)
+            Return Me.GetValue(TableUtils.Approval2DateColumn).ToDateTime()
         End Get
         Set(ByVal Value As Date)
             Dim c As ColumnValue = New ColumnValue(Value)

@@ -67,7 +67,7 @@ Public Class BaseTrainingRequestTable
     Me.DataAdapter = New TrainingRequestSqlTable
     ' TrainingRequestSqlTable must derive from MicrosoftDynamicSQLAdapter, or this cast throws. The
     ' adapter uses the same connection as the table.
-    CType(Me.DataAdapter, BaseClasses.Data.SqlProvider.MicrosoftDynamicSQLAdapter).ConnectionName = Me.ConnectionName
+    Me.DataAdapter.ConnectionName = Me.ConnectionName
     ' This step must come after the adapter is created, because it copies that adapter's metadata
     ' into the definition.
     Me.TableDefinition.AdapterMetaData = Me.DataAdapter.AdapterMetaData
@@ -85,7 +85,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property RequestIDName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(0), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(0).UniqueName
     End Get
   End Property
 
@@ -97,7 +97,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property EmployeeNoName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(1), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(1).UniqueName
     End Get
   End Property
 
@@ -109,7 +109,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property RequestDateName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(2), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(2).UniqueName
     End Get
   End Property
 
@@ -121,7 +121,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property CourseCodeName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(3), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(3).UniqueName
     End Get
   End Property
 
@@ -133,7 +133,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property InstructorName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(4), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(4).UniqueName
     End Get
   End Property
 
@@ -145,7 +145,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property LocationName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(5), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(5).UniqueName
     End Get
   End Property
 
@@ -157,7 +157,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property TrainingTypeCodeName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(6), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(6).UniqueName
     End Get
   End Property
 
@@ -169,7 +169,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property ScheduledStartDateName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(7), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(7).UniqueName
     End Get
   End Property
 
@@ -181,7 +181,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property ScheduledEndDateName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(8), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(8).UniqueName
     End Get
   End Property
 
@@ -193,7 +193,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property BudgetCostName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(9), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(9).UniqueName
     End Get
   End Property
 
@@ -205,7 +205,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property CourseNotesName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(10), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(10).UniqueName
     End Get
   End Property
 
@@ -217,7 +217,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property Approval1Name() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(11), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(11).UniqueName
     End Get
   End Property
 
@@ -229,7 +229,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property Approval1DateName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(12), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(12).UniqueName
     End Get
   End Property
 
@@ -241,7 +241,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property Approval2Name() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(13), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(13).UniqueName
     End Get
   End Property
 
@@ -253,7 +253,7 @@ Public Class BaseTrainingRequestTable
 
   Public Shared ReadOnly Property Approval2DateName() As String
     Get
-      Return CType(TrainingRequestTable.Instance.TableDefinition.ColumnList(14), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingRequestTable.Instance.TableDefinition.ColumnList(14).UniqueName
     End Get
   End Property
 
@@ -289,7 +289,7 @@ Public Class BaseTrainingRequestTable
       ByVal Approval2DateValue As String _
       ) As BaseClasses.Data.KeyValue
 
-    Dim rec As IPrimaryKeyRecord = CType(Me.CreateRecord, IPrimaryKeyRecord)
+    Dim rec As IPrimaryKeyRecord = Me.CreateRecord
 
     rec.SetString(EmployeeNoValue, Me.EmployeeNoColumn)
     rec.SetString(RequestDateValue, Me.RequestDateColumn)

@@ -46,7 +46,7 @@ Public Class BaseTrainingTypeRecord
     ''' Wraps the string in a ColumnValue. This has the same effect as assigning TypeCode.
     ''' </summary>
     Public Sub SetTypeCodeFieldValue(ByVal val As String)
-        Dim tempVal As New BaseClasses.Data.ColumnValue((val))
+        Dim tempVal As New BaseClasses.Data.ColumnValue(val)
         Me.SetValue(tempVal, TableUtils.TypeCodeColumn)
     End Sub
 
@@ -63,7 +63,7 @@ Public Class BaseTrainingTypeRecord
     End Sub
 
     Public Sub SetTypeDescriptionFieldValue(ByVal val As String)
-        Dim tempVal As New BaseClasses.Data.ColumnValue((val))
+        Dim tempVal As New BaseClasses.Data.ColumnValue(val)
         Me.SetValue(tempVal, TableUtils.TypeDescriptionColumn)
     End Sub
 
@@ -80,7 +80,7 @@ Public Class BaseTrainingTypeRecord
     End Sub
 
     Public Sub SetNotesFieldValue(ByVal val As String)
-        Dim tempVal As New BaseClasses.Data.ColumnValue((val))
+        Dim tempVal As New BaseClasses.Data.ColumnValue(val)
         Me.SetValue(tempVal, TableUtils.NotesColumn)
     End Sub
 
@@ -94,7 +94,7 @@ Public Class BaseTrainingTypeRecord
         End Get
         
         Set(ByVal val As String)
-            Dim tempVal As New BaseClasses.Data.ColumnValue((val))
+            Dim tempVal As New BaseClasses.Data.ColumnValue(val)
             Me.SetValue(tempVal, TableUtils.TypeCodeColumn)
         End Set
     End Property
@@ -108,7 +108,7 @@ Public Class BaseTrainingTypeRecord
         End Get
         
         Set(ByVal val As String)
-            Dim tempVal As New BaseClasses.Data.ColumnValue((val))
+            Dim tempVal As New BaseClasses.Data.ColumnValue(val)
             Me.SetValue(tempVal, TableUtils.TypeDescriptionColumn)
         End Set
     End Property
@@ -122,7 +122,7 @@ Public Class BaseTrainingTypeRecord
         End Get
         
         Set(ByVal val As String)
-            Dim tempVal As New BaseClasses.Data.ColumnValue((val))
+            Dim tempVal As New BaseClasses.Data.ColumnValue(val)
             Me.SetValue(tempVal, TableUtils.NotesColumn)
         End Set
     End Property

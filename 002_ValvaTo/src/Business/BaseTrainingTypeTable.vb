@@ -67,7 +67,7 @@ Public Class BaseTrainingTypeTable
     Me.DataAdapter = New TrainingTypeSqlTable
     ' TrainingTypeSqlTable must derive from MicrosoftDynamicSQLAdapter, or this cast throws. The
     ' adapter uses the same connection as the table.
-    CType(Me.DataAdapter, BaseClasses.Data.SqlProvider.MicrosoftDynamicSQLAdapter).ConnectionName = Me.ConnectionName
+    Me.DataAdapter.ConnectionName = Me.ConnectionName
     ' This step must come after the adapter is created, because it copies that adapter's metadata
     ' into the definition.
     Me.TableDefinition.AdapterMetaData = Me.DataAdapter.AdapterMetaData
@@ -90,7 +90,7 @@ Public Class BaseTrainingTypeTable
   Public Shared ReadOnly Property TypeCodeName() As String
     Get
       ' Shared access touches Instance, so the first call builds the singleton.
-      Return CType(TrainingTypeTable.Instance.TableDefinition.ColumnList(0), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingTypeTable.Instance.TableDefinition.ColumnList(0).UniqueName
     End Get
   End Property
   
@@ -106,7 +106,7 @@ Public Class BaseTrainingTypeTable
 
   Public Shared ReadOnly Property TypeDescriptionName() As String
     Get
-      Return CType(TrainingTypeTable.Instance.TableDefinition.ColumnList(1), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingTypeTable.Instance.TableDefinition.ColumnList(1).UniqueName
     End Get
   End Property
   
@@ -122,7 +122,7 @@ Public Class BaseTrainingTypeTable
 
   Public Shared ReadOnly Property NotesName() As String
     Get
-      Return CType(TrainingTypeTable.Instance.TableDefinition.ColumnList(2), BaseClasses.Data.BaseColumn).UniqueName
+      Return TrainingTypeTable.Instance.TableDefinition.ColumnList(2).UniqueName
     End Get
   End Property
   
@@ -150,7 +150,7 @@ Public Class BaseTrainingTypeTable
       ) As BaseClasses.Data.KeyValue
 
     ' All three fields are set before Create. The return value is the new record's key.
-    Dim rec As IPrimaryKeyRecord = CType(Me.CreateRecord, IPrimaryKeyRecord)
+    Dim rec As IPrimaryKeyRecord = Me.CreateRecord
 
     rec.SetString(TypeCodeValue, Me.TypeCodeColumn)
     rec.SetString(TypeDescriptionValue, Me.TypeDescriptionColumn)

@@ -55,9 +55,8 @@ Public Class BaseTrainingInstructorRecord
     ' This is a "helper" method, but gets the column value as a string.
     Public Function GetInstructorCodeFieldValue() As String
         ' The string form cannot tell a SQL NULL from text, so use GetInstructorCodeValue when
-        ' that matters. The CType to String changes nothing, since ToString already returns a
-        ' String.
-        Return CType(Me.GetValue(BaseTrainingInstructorRecord.TableUtils.InstructorCodeColumn).ToString,String)
+        ' that matters.
+        Return Me.GetValue(BaseTrainingInstructorRecord.TableUtils.InstructorCodeColumn).ToString
     End Function
     
     ' This is a "helper" method, and allows you to set the value for this column in this record.
@@ -82,7 +81,7 @@ Public Class BaseTrainingInstructorRecord
     ' This is a "helper" method, but gets the column value as a string.
     Public Function GetInstructorNameFieldValue() As String
         ' The same NULL caveat applies as for GetInstructorCodeFieldValue.
-        Return CType(Me.GetValue(BaseTrainingInstructorRecord.TableUtils.InstructorNameColumn).ToString,String)
+        Return Me.GetValue(BaseTrainingInstructorRecord.TableUtils.InstructorNameColumn).ToString
     End Function
     
     ' This is a "helper" method, and allows you to set the value for this column in this record.
@@ -107,7 +106,7 @@ Public Class BaseTrainingInstructorRecord
     ' This is a "helper" method, but gets the column value as a string.
     Public Function GetNotesFieldValue() As String
         ' The same NULL caveat applies as for GetInstructorCodeFieldValue.
-        Return CType(Me.GetValue(BaseTrainingInstructorRecord.TableUtils.NotesColumn).ToString,String)
+        Return Me.GetValue(BaseTrainingInstructorRecord.TableUtils.NotesColumn).ToString
     End Function
     
     ' This is a "helper" method, and allows you to set the value for this column in this record.
@@ -129,7 +128,7 @@ Public Class BaseTrainingInstructorRecord
         Get
             ' Reads through the same TableUtils column object the helper methods use, so the
             ' property and the helpers stay in step.
-            Return CType(Me.GetValue(TableUtils.InstructorCodeColumn).ToString, String)
+            Return Me.GetValue(TableUtils.InstructorCodeColumn).ToString
         End Get
         Set(ByVal val As String)
             Me.SetValue(New ColumnValue(val), TableUtils.InstructorCodeColumn)
@@ -139,7 +138,7 @@ Public Class BaseTrainingInstructorRecord
     ' This property provides direct access to the value of the record's InstructorName field.
     Public Property InstructorName() As String
         Get
-            Return CType(Me.GetValue(TableUtils.InstructorNameColumn).ToString, String)
+            Return Me.GetValue(TableUtils.InstructorNameColumn).ToString
         End Get
         Set(ByVal val As String)
             Me.SetValue(New ColumnValue(val), TableUtils.InstructorNameColumn)
@@ -149,7 +148,7 @@ Public Class BaseTrainingInstructorRecord
     ' This property provides direct access to the value of the record's Notes field.
     Public Property Notes() As String
         Get
-            Return CType(Me.GetValue(TableUtils.NotesColumn).ToString, String)
+            Return Me.GetValue(TableUtils.NotesColumn).ToString
         End Get
         Set(ByVal val As String)
             Me.SetValue(New ColumnValue(val), TableUtils.NotesColumn)
